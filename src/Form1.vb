@@ -24,7 +24,7 @@ Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            Dim objReader As System.IO.TextReader = System.IO.File.OpenText(System.IO.Path.GetDirectoryName(Assembly.GetExecutingAssembly.GetName.CodeBase) & "\settings.txt")
+            Dim objReader As System.IO.TextReader = System.IO.File.OpenText(System.IO.Path.GetDirectoryName(Assembly.GetExecutingAssembly.Location) & "\settings.txt")
 
             Dim RequestUrl As String = objReader.ReadLine
             ' InStr returns 0 when there is no "?", so the host name becomes the first query
