@@ -112,7 +112,7 @@ Partial Class Form1
         Me.b_OK.Font = New System.Drawing.Font("Tahoma", 16.0!, System.Drawing.FontStyle.Regular)
         Me.b_OK.Location = New System.Drawing.Point(228, 101)
         Me.b_OK.Name = "b_OK"
-        Me.b_OK.Size = New System.Drawing.Size(80, 32)
+        Me.b_OK.Size = New System.Drawing.Size(80, 34)
         Me.b_OK.TabIndex = 15
         Me.b_OK.Text = "OK"
         '
@@ -174,7 +174,7 @@ Partial Class Form1
         Me.b_Reset.Font = New System.Drawing.Font("Tahoma", 16.0!, System.Drawing.FontStyle.Regular)
         Me.b_Reset.Location = New System.Drawing.Point(228, 153)
         Me.b_Reset.Name = "b_Reset"
-        Me.b_Reset.Size = New System.Drawing.Size(80, 32)
+        Me.b_Reset.Size = New System.Drawing.Size(80, 34)
         Me.b_Reset.TabIndex = 16
         Me.b_Reset.Text = "Reset"
         '
