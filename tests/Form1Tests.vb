@@ -45,6 +45,12 @@ Public Class Form1Tests
         End Get
     End Property
 
+    Private ReadOnly Property PageUrl() As String
+        Get
+            Return CType(form.Controls.Find("WebBrowser1", True)(0), WebBrowser).Url.ToString
+        End Get
+    End Property
+
     Private ReadOnly Property Display() As String
         Get
             Return form.Controls.Find("tb_Code", True)(0).Text
@@ -67,6 +73,19 @@ Public Class Form1Tests
     Public Sub Dispose() Implements IDisposable.Dispose
         If answerer IsNot Nothing Then answerer.Dispose()
         If form IsNot Nothing Then form.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub StartOpensThePageWithTheHostName()
+        Start()
+        Assert.Equal("http://127.0.0.1:8765/MT_Portable.aspx?HN=" & Net.Dns.GetHostName, PageUrl)
+        Assert.True(KeypadShown)
+    End Sub
+
+    <Fact>
+    Public Sub StartAddsTheHostNameToAQuery()
+        Start("http://127.0.0.1:8765/MT_Portable.aspx?id=1")
+        Assert.Equal("http://127.0.0.1:8765/MT_Portable.aspx?id=1&HN=" & Net.Dns.GetHostName, PageUrl)
     End Sub
 
     <Fact>
@@ -162,6 +181,20 @@ Public Class Form1Tests
         Send("9876")
         Assert.Equal("Chiudi", answered)
         Assert.True(form.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub SoftKeyboardIsPutAwayOnThePortablePage()
+        Start()
+        form.InputPanel1.Enabled = True
+        Assert.False(form.InputPanel1.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub SoftKeyboardStaysUpOnAnotherPage()
+        Start("http://127.0.0.1:8765/Default.aspx")
+        form.InputPanel1.Enabled = True
+        Assert.True(form.InputPanel1.Enabled)
     End Sub
 
 End Class
