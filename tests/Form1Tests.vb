@@ -160,7 +160,6 @@ Public Class Form1Tests
         answered = Nothing
         Answer("No")
         Press("b_OK")
-        Application.DoEvents()
         Assert.Null(answered)
         Assert.True(KeypadShown)
     End Sub
