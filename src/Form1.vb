@@ -183,6 +183,10 @@ Public Class Form1
     ''' </summary>
     Public Sub myControl(ByVal key As Char)
 
+        ' The first key of an entry clears the digits left by the one before.
+        If count = 0 Then
+            Array.Clear(Codice, 0, Codice.Length)
+        End If
         If count < 4 Then
             Codice(count) = key
         End If

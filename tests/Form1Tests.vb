@@ -113,9 +113,13 @@ Public Class Form1Tests
     <Fact>
     Public Sub WrongCodeAndOkClearsDisplayAndKeepsKeypad()
         Start()
-        Enter("1235")
+        Enter("5234")
         Press("b_OK")
         Assert.Equal("", Display)
+        Assert.True(KeypadShown)
+        ' A shorter entry after it is not filled out with its digits.
+        Enter("1")
+        Press("b_OK")
         Assert.True(KeypadShown)
     End Sub
 
