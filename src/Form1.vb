@@ -23,8 +23,9 @@ Public Class Form1
     Private countCC As Integer
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim objReader As System.IO.TextReader = Nothing
         Try
-            Dim objReader As System.IO.TextReader = System.IO.File.OpenText(System.IO.Path.GetDirectoryName(Assembly.GetExecutingAssembly.Location) & "\settings.txt")
+            objReader = System.IO.File.OpenText(System.IO.Path.GetDirectoryName(Assembly.GetExecutingAssembly.Location) & "\settings.txt")
 
             Dim RequestUrl As String = objReader.ReadLine
             ' InStr returns 0 when there is no "?", so the host name becomes the first query
@@ -50,6 +51,8 @@ Public Class Form1
             MsgBox("Errore nel file di configurazione settings.txt", , "Errore")
             Errore = True
             Me.Close()
+        Finally
+            If objReader IsNot Nothing Then objReader.Close()
         End Try
 
     End Sub

@@ -9,9 +9,6 @@ Public Class Form1Tests
     Private answered As String
 
     Private Sub WriteSettings(ByVal url As String)
-        ' Form1_Load leaves its reader open: let it go before the file is written again.
-        GC.Collect()
-        GC.WaitForPendingFinalizers()
         IO.File.WriteAllLines(settings, {url, "1234", "9876"})
     End Sub
 
