@@ -126,58 +126,40 @@ Public Class Form1
 
     '''''''''''''''''''Azione dei bottoni numerici :start:
     Private Sub b_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b_1.Click
-        Dim key As Char = "1"c
-
-        myControl(key)
+        myControl("1"c)
 
     End Sub
 
     Private Sub b_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b_2.Click
-        Dim key As Char = "2"c
-
-        myControl(key)
+        myControl("2"c)
     End Sub
 
     Private Sub b_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b_3.Click
-        Dim key As Char = "3"c
-
-        myControl(key)
+        myControl("3"c)
     End Sub
 
     Private Sub b_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b_4.Click
-        Dim key As Char = "4"c
-
-        myControl(key)
+        myControl("4"c)
     End Sub
 
     Private Sub b_5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b_5.Click
-        Dim key As Char = "5"c
-
-        myControl(key)
+        myControl("5"c)
     End Sub
 
     Private Sub b_6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b_6.Click
-        Dim key As Char = "6"c
-
-        myControl(key)
+        myControl("6"c)
     End Sub
 
     Private Sub b_7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b_7.Click
-        Dim key As Char = "7"c
-
-        myControl(key)
+        myControl("7"c)
     End Sub
 
     Private Sub b_8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b_8.Click
-        Dim key As Char = "8"c
-
-        myControl(key)
+        myControl("8"c)
     End Sub
 
     Private Sub b_9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b_9.Click
-        Dim key As Char = "9"c
-
-        myControl(key)
+        myControl("9"c)
     End Sub
 
     ''' <summary>
