@@ -172,7 +172,7 @@ Public Class Form1
         If count = 0 Then
             Array.Clear(Codice, 0, Codice.Length)
         End If
-        If count < 4 Then
+        If count < Codice.Length Then
             Codice(count) = key
         End If
         count = count + 1
